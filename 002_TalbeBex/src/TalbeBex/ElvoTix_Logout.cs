@@ -4,8 +4,6 @@ namespace TalbeBex
     using System.Activities;
     using System.Activities.Expressions;
     using System.Activities.Statements;
-    using System.Activities.Validation;
-    using System.Activities.XamlIntegration;
     using System.Collections.Generic;
     using System.Collections.ObjectModel;
     using System.Diagnostics;
@@ -17,11 +15,8 @@ namespace TalbeBex
     using System.Xml;
     using UiPath.Core;
     using UiPath.Core.Activities;
-    using UiPath.Shared.Activities;
-    using UiPath.UIAutomationCore.Contracts;
     using UiPath.UIAutomationNext.Activities;
     using UiPath.UIAutomationNext.Enums;
-    using UiPath.UiAutomation.Activities;
     using Microsoft.VisualBasic.Activities;
     
     
@@ -240,8 +235,8 @@ namespace TalbeBex
             __ref3_5.Expression = __reference3_1;
             __ref3_5.EvaluationOrder = -1;
             __assign7.To = __ref3_5;
-            __assign7.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"ElvoTix_Acti" +
-                        "vitiesV2.ElvoTix_Logout, ElvoTix.ActivitiesV2\").Assembly.Location).Direc" +
+            __assign7.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"TalbeBex" +
+                        ".ElvoTix_Logout, ElvoTix.ActivitiesV2\").Assembly.Location).Direc" +
                         "tory.FullName, \"..\\..\\content\".Replace(\"\\\"C, System.IO.Path.DirectorySeparatorChar)" +
                         ")"));
             __assign7.DisplayName = "Assign";

@@ -2,21 +2,9 @@ namespace UiPath {
     using System.Activities;
     using System.Linq.Expressions;
     using System.Windows.Markup;
-    using System.Activities.Validation;
-    using System.Activities.XamlIntegration;
     using System.Activities.Expressions;
     using UiPath.Core;
     using UiPath.Core.Activities;
-    using UiPath.Excel;
-    using UiPath.Excel.Activities;
-    using UiPath.Excel.Activities.API;
-    using UiPath.Excel.Activities.API.Models;
-    using UiPath.Orchestrator.Client.Models;
-    using UiPath.Testing;
-    using UiPath.Testing.Activities.Api.Models;
-    using UiPath.Testing.Activities.TestData;
-    using UiPath.Testing.Activities.TestData.Models.UiPathTestData;
-    using UiPath.Testing.Enums;
     
     
     public static class MapFilePathToActivity_93063903935340c8aab522ec692cb083 {
