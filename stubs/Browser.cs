@@ -13,13 +13,15 @@ namespace UiPath.Core
     /// <summary>A browser window.</summary>
     public class UiElement
     {
+        private readonly IReadOnlyList<PageElement> elements;
+
         internal UiElement(string url, bool isPrivate, bool isMaximized)
         {
             var uri = new System.Uri(url);
             var page = XDocument.Load(Path.Combine(System.Environment.GetEnvironmentVariable("BROWSER_PAGES"), uri.Host, uri.AbsolutePath.Trim('/'), "index.xhtml"));
             Url = url;
             Title = page.Descendants().FirstOrDefault(e => e.Name.LocalName == "title")?.Value;
-            Elements = page.Descendants().Select(e => new PageElement(e)).ToList();
+            elements = page.Descendants().Select(e => new PageElement(e)).ToList();
             IsOpen = true;
             IsPrivate = isPrivate;
             IsMaximized = isMaximized;
@@ -35,13 +37,11 @@ namespace UiPath.Core
 
         public bool IsMaximized { get; }
 
-        public IReadOnlyList<PageElement> Elements { get; }
-
         /// <summary>The first element of the page that has every attribute of the selector, or null.</summary>
         public PageElement Find(string selector)
         {
             var attributes = Regex.Matches(selector, @"([\w:]+)='([^']*)'").Select(m => (m.Groups[1].Value, m.Groups[2].Value)).ToList();
-            return Elements.FirstOrDefault(element => attributes.All(a => string.Equals(element.Attribute(a.Item1), a.Item2, System.StringComparison.OrdinalIgnoreCase)));
+            return elements.FirstOrDefault(element => attributes.All(a => string.Equals(element.Attribute(a.Item1), a.Item2, System.StringComparison.OrdinalIgnoreCase)));
         }
     }
 
