@@ -1,6 +1,7 @@
 using System;
 using System.Activities;
 using System.Collections.Generic;
+using System.Globalization;
 using System.IO;
 using UiPath.Core;
 using Xunit;
@@ -12,6 +13,7 @@ using static UiPath.MapFilePathToActivity_93063903935340c8aab522ec692cb083;
 public class ActivitiesTests : IDisposable
 {
     private readonly string startDirectory = Environment.CurrentDirectory;
+    private readonly CultureInfo culture = CultureInfo.CurrentCulture;
     private readonly TextWriter console = Console.Out;
     private readonly StringWriter log = new StringWriter();
     private readonly string assets = Path.GetTempFileName();
@@ -27,6 +29,7 @@ public class ActivitiesTests : IDisposable
     public void Dispose()
     {
         Console.SetOut(console);
+        CultureInfo.CurrentCulture = culture;
         File.Delete(assets);
     }
 
@@ -74,6 +77,17 @@ public class ActivitiesTests : IDisposable
 
         Assert.False(browser.IsOpen);
         Assert.Equal(new[] { "Info: Enter 'ElvoTix_Logout'", "Info: Exit 'ElvoTix_Logout'" }, Lines()[2..]);
+    }
+
+    [Fact]
+    public void LogoutClosesTheWindowWhereTheCultureSeparatesListsWithSemicolons()
+    {
+        var browser = Login();
+        CultureInfo.CurrentCulture = new CultureInfo("da-DK");
+
+        Logout(browser);
+
+        Assert.False(browser.IsOpen);
     }
 
     [Fact]

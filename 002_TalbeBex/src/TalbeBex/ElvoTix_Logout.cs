@@ -318,7 +318,7 @@ namespace TalbeBex
             UiPath.UIAutomationNext.TargetApp __TargetApp1 = new UiPath.UIAutomationNext.TargetApp();
             // The area is the recorded window bounds. The negative origin is read as it stands:
             // left and top at -8, width 2576, height 1408.
-            __TargetApp1.Area = ((System.Drawing.Rectangle)(System.ComponentModel.TypeDescriptor.GetConverter(typeof(System.Drawing.Rectangle)).ConvertFrom("-8, -8, 2576, 1408")));
+            __TargetApp1.Area = ((System.Drawing.Rectangle)(System.ComponentModel.TypeDescriptor.GetConverter(typeof(System.Drawing.Rectangle)).ConvertFromInvariantString("-8, -8, 2576, 1408")));
             __TargetApp1.BrowserType = UiPath.UIAutomationNext.Enums.NBrowserType.Firefox;
             __TargetApp1.IconBase64 = "iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAAAXNSR0IArs4c6QAAAARnQU1BAACxjwv8YQUA" +
                 "AAAJcEhZcwAADsMAAA7DAcdvqGQAAAa5SURBVFhHrVcJUJRlGF6zoTRHR3O8rRRKRhOdhPFKRkEURREpNFEw" +
