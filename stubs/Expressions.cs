@@ -26,16 +26,15 @@ namespace System.Activities.Expressions
         public AssemblyName AssemblyName { get; set; }
     }
 
+    /// <summary>Nothing compiles Visual Basic here, so the imports and references are not kept.</summary>
     public static class TextExpression
     {
         public static void SetNamespacesForImplementation(Activity target, IList<string> namespaces)
         {
-            target.Namespaces = namespaces;
         }
 
         public static void SetReferencesForImplementation(Activity target, IList<AssemblyReference> references)
         {
-            target.References = references;
         }
     }
 

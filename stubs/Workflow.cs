@@ -14,10 +14,6 @@ namespace System.Activities
 
         internal Expressions.ICompiledExpressionRoot CompiledExpressionRoot { get; set; }
 
-        internal IList<string> Namespaces { get; set; }
-
-        internal IList<Expressions.AssemblyReference> References { get; set; }
-
         // An activity made of other activities runs the tree its Implementation builds, in the
         // scope that holds its own arguments.
         internal virtual void Execute(ActivityContext context)
