@@ -288,7 +288,7 @@ namespace TalbeBex
             // through this compiled expression root. Text and root must agree, so changing the
             // wording of any VisualBasicValue or VisualBasicReference means the expressions class
             // has to be regenerated to match.
-            CompiledExpressionInvoker.SetCompiledExpressionRootForImplementation(this, new Namespace_443f.ElvoTix_Login_Expressions(this));
+            CompiledExpressionInvoker.SetCompiledExpressionRootForImplementation(this, new ElvoTix_Login_Expressions(this));
         }
 
 

@@ -131,7 +131,7 @@ namespace TalbeBex
             // The expression root supplies the compiled forms of the Visual Basic expression texts
             // in this class. If an expression text here is edited, it must still match the
             // compiled root, or it will fail to resolve at run time.
-            System.Activities.Expressions.CompiledExpressionInvoker.SetCompiledExpressionRootForImplementation(this, new Namespace_224c.ElvoTix_Logout_Expressions(this));
+            System.Activities.Expressions.CompiledExpressionInvoker.SetCompiledExpressionRootForImplementation(this, new ElvoTix_Logout_Expressions(this));
         }
         
         private System.Activities.Activity GetImplementation()

@@ -18,7 +18,7 @@ Imports UiPath.Core
 Imports UiPath.Testing.Activities
 Imports __TalbeBex.ElvoTix_Login__.CompilationFlags
 
-Namespace Namespace_443f
+Namespace TalbeBex
     ''' <summary>
     ''' This is the compiled expression root for the login step. CanExecuteExpression maps each
     ''' expression text, type and scope to an id from 0 to 13. Both InvokeExpression overloads and

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Option Infer Off
 
-Namespace Global.Namespace_224c
+Namespace Global.TalbeBex
     ''' <summary>
     ''' This is the compiled expression root for the logout step. CanExecuteExpression maps each
     ''' expression text, type, reference flag and scope to an id from 0 to 7. Both InvokeExpression
