@@ -31,6 +31,8 @@ namespace System.Activities
 
     public abstract class Argument
     {
+        public const int UnspecifiedEvaluationOrder = -1;
+
         public int EvaluationOrder { get; set; }
     }
 

@@ -42,7 +42,7 @@ namespace TalbeBex
             {
                 Expression = null,
             };
-            this.in_Browser.EvaluationOrder = -1;
+            this.in_Browser.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
             // These imports and the assembly list below are what the Visual Basic expressions are
             // checked against. If "System.IO" or "System.Reflection" is removed, the directory
             // expression further down stops compiling.
@@ -145,19 +145,15 @@ namespace TalbeBex
             System.Activities.Statements.Catch<System.Exception> __handler1 = new System.Activities.Statements.Catch<System.Exception>();
             System.Activities.ActivityAction<System.Exception> __ActivityDelegate1 = new System.Activities.ActivityAction<System.Exception>();
             __ActivityDelegate1.DisplayName = "ActivityAction`1";
-            System.Activities.ActivityAction<System.Exception> __action1 = __ActivityDelegate1;
             // The handler first puts the saved working directory back and only then rethrows. This
             // way the directory is already restored when the exception leaves this activity, and
             // the caller still sees the original exception.
             System.Activities.Statements.Sequence __sequence2_5 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param2_5 = __sequence2_5.Activities;
             System.Activities.Statements.If __if1_1 = new System.Activities.Statements.If();
             // The flag is read at run time. If it is false, nothing is ever saved, and the handler
             // does nothing but rethrow.
             __if1_1.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
-            System.Activities.Statements.If __if21 = __if1_1;
             System.Activities.Statements.Sequence __sequence12 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param12 = __sequence12.Activities;
             System.Activities.Statements.Assign __assign2 = new System.Activities.Statements.Assign();
             System.Activities.OutArgument<string> __ref1 = new System.Activities.OutArgument<string>();
             Microsoft.VisualBasic.Activities.VisualBasicReference<string> __reference1_1 = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
@@ -165,24 +161,24 @@ namespace TalbeBex
             __reference1_1.Result = null;
             __reference1_1.DisplayName = "VisualBasicReference<String>";
             __ref1.Expression = __reference1_1;
-            __ref1.EvaluationOrder = -1;
+            __ref1.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
             __assign2.To = __ref1;
             __assign2.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
             __assign2.DisplayName = "Assign";
-            __param12.Add(__assign2);
+            __sequence12.Activities.Add(__assign2);
             __sequence12.DisplayName = "Sequence";
-            __if21.Then = __sequence12;
-            __if21.Else = null;
-            __if21.DisplayName = "If";
-            __param2_5.Add(__if21);
+            __if1_1.Then = __sequence12;
+            __if1_1.Else = null;
+            __if1_1.DisplayName = "If";
+            __sequence2_5.Activities.Add(__if1_1);
             // Rethrow keeps the original exception and stack, so callers see the real failure
             // rather than something raised inside the handler.
             System.Activities.Statements.Rethrow __rethrow1_1 = new System.Activities.Statements.Rethrow();
             __rethrow1_1.DisplayName = "Rethrow";
-            __param2_5.Add(__rethrow1_1);
+            __sequence2_5.Activities.Add(__rethrow1_1);
             __sequence2_5.DisplayName = "Sequence";
-            __action1.Handler = __sequence2_5;
-            __handler1.Action = __action1;
+            __ActivityDelegate1.Handler = __sequence2_5;
+            __handler1.Action = __ActivityDelegate1;
             // The variable is declared on the outermost sequence. That scope lets the try body,
             // the catch handler and the finally block all read and write the same saved value.
             System.Activities.Variable<string> __variable1_0 = new System.Activities.Variable<string>
@@ -190,36 +186,31 @@ namespace TalbeBex
                 Name = "____currentDirectory____",
                 Modifiers = System.Activities.VariableModifiers.None
             };
-            System.Activities.Variable<string> ____currentDirectory____variable = __variable1_0;
             System.Activities.Statements.Sequence __sequence2 = new System.Activities.Statements.Sequence();
-            __param2_5 = __sequence2.Activities;
             System.Activities.Statements.TryCatch __try2 = new System.Activities.Statements.TryCatch();
             __try2.Catches.Add(__handler1);
             System.Activities.Statements.Sequence __sequence4_1 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param4_1 = __sequence4_1.Activities;
             // The wrapper runs inside the try. That way a failure while the content path is being
             // resolved still reaches the catch and the finally block.
             System.Activities.Statements.If __if4_5 = new System.Activities.Statements.If();
             __if4_5.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
-            System.Activities.Statements.If __if3 = __if4_5;
             System.Activities.Statements.Sequence __sequence13 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param13 = __sequence13.Activities;
             // The directory is saved before it is changed. Swapping these two assigns would save
             // the content path, and the caller's directory would never come back.
             System.Activities.Statements.Assign __assign5 = new System.Activities.Statements.Assign();
             System.Activities.OutArgument<string> __ref2 = new System.Activities.OutArgument<string>();
             System.Activities.Expressions.VariableReference<string> __reference2_5 = new System.Activities.Expressions.VariableReference<string>
             {
-                Variable = ____currentDirectory____variable
+                Variable = __variable1_0
             };
             __reference2_5.Result = null;
             __reference2_5.DisplayName = "VariableReference<String>";
             __ref2.Expression = __reference2_5;
-            __ref2.EvaluationOrder = -1;
+            __ref2.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
             __assign5.To = __ref2;
             __assign5.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.Environment.CurrentDirectory"));
             __assign5.DisplayName = "Assign";
-            __param13.Add(__assign5);
+            __sequence13.Activities.Add(__assign5);
             // The new directory is "..\..\content", taken relative to the folder of the package
             // assembly. The backslashes are swapped for the platform separator. For example, an
             // assembly at /pkg/lib/net6.0/x.dll gives /pkg/lib/net6.0/../../content, which is
@@ -233,45 +224,42 @@ namespace TalbeBex
             __reference3_1.Result = null;
             __reference3_1.DisplayName = "VisualBasicReference<String>";
             __ref3_5.Expression = __reference3_1;
-            __ref3_5.EvaluationOrder = -1;
+            __ref3_5.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
             __assign7.To = __ref3_5;
             __assign7.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"TalbeBex" +
                         ".ElvoTix_Logout, ElvoTix.ActivitiesV2\").Assembly.Location).Direc" +
                         "tory.FullName, \"..\\..\\content\".Replace(\"\\\"C, System.IO.Path.DirectorySeparatorChar)" +
                         ")"));
             __assign7.DisplayName = "Assign";
-            __param13.Add(__assign7);
+            __sequence13.Activities.Add(__assign7);
             __sequence13.DisplayName = "Sequence";
-            __if3.Then = __sequence13;
-            __if3.Else = null;
-            __if3.DisplayName = "If";
-            __param4_1.Add(__if3);
+            __if4_5.Then = __sequence13;
+            __if4_5.Else = null;
+            __if4_5.DisplayName = "If";
+            __sequence4_1.Activities.Add(__if4_5);
             // This sequence is the step itself. Its display name and its id "Sequence_1" are what
             // logs and traces show.
             System.Activities.Statements.Sequence __sequence8 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param8 = __sequence8.Activities;
             // The enter message is written inside the try, after the directory switch. A failure
             // in the switch therefore produces no enter line.
             UiPath.Core.Activities.LogMessage __LogMessage2 = new UiPath.Core.Activities.LogMessage();
             __LogMessage2.DisplayName = "Log Message";
-            UiPath.Core.Activities.LogMessage __LogMessage2_199 = __LogMessage2;
             System.Activities.InArgument<UiPath.Core.Activities.LogLevel> __InArgument16 = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
             __InArgument16.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
             {
                 Value = UiPath.Core.Activities.LogLevel.Info,
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>)(__InArgument16.Expression)).DisplayName = "Literal<LogLevel>";
-            __InArgument16.EvaluationOrder = -1;
-            __LogMessage2_199.Level = __InArgument16;
+            __InArgument16.Expression.DisplayName = "Literal<LogLevel>";
+            __InArgument16.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __LogMessage2.Level = __InArgument16;
             __LogMessage2.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Enter \'ElvoTix_Logout\'\""));
-            __param8.Add(((UiPath.Core.Activities.LogMessage)(this.Init(__LogMessage2, "LogMessage_1"))));
+            __sequence8.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(__LogMessage2, "LogMessage_1"));
             // The card attaches to the browser passed in as in_Browser. OpenMode Never means it
             // never starts a browser of its own, so in_Browser has to refer to a live browser.
             UiPath.UIAutomationNext.Activities.NApplicationCard __NApplicationCard1 = new UiPath.UIAutomationNext.Activities.NApplicationCard();
             __NApplicationCard1.AttachMode = UiPath.UIAutomationNext.Enums.NAppAttachMode.SingleWindow;
             __NApplicationCard1.DisplayName = "Use Browser Firefox";
-            UiPath.UIAutomationNext.Activities.NApplicationCard __NApplicationCard1_200 = __NApplicationCard1;
             // CloseMode Always closes the attached browser when the card finishes. The Do body is
             // empty, so this close is the whole effect of the step.
             System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode> __InArgument1 = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode>();
@@ -280,9 +268,9 @@ namespace TalbeBex
                 Value = UiPath.UIAutomationNext.Enums.NAppCloseMode.Always,
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppCloseMode>)(__InArgument1.Expression)).DisplayName = "Literal<NAppCloseMode>";
-            __InArgument1.EvaluationOrder = -1;
-            __NApplicationCard1_200.CloseMode = __InArgument1;
+            __InArgument1.Expression.DisplayName = "Literal<NAppCloseMode>";
+            __InArgument1.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __NApplicationCard1.CloseMode = __InArgument1;
             __NApplicationCard1.IsIncognito = null;
             __NApplicationCard1.OutUiElement = null;
             __NApplicationCard1.ScopeGuid = "0d55b8c5-e409-4852-a378-53bdb805da2b";
@@ -291,16 +279,15 @@ namespace TalbeBex
             __NApplicationCard1.InUiElement = new System.Activities.InArgument<UiPath.Core.UiElement>(new Microsoft.VisualBasic.Activities.VisualBasicValue<UiPath.Core.UiElement>("in_Browser"));
             // Simulate sends input without needing the window to have focus.
             __NApplicationCard1.InteractionMode = UiPath.UIAutomationNext.Enums.NInteractionMode.Simulate;
-            UiPath.UIAutomationNext.Activities.NApplicationCard __NApplicationCard1_201 = __NApplicationCard1;
             System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode> __InArgument2 = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode>();
             __InArgument2.Expression = new System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppOpenMode>
             {
                 Value = UiPath.UIAutomationNext.Enums.NAppOpenMode.Never,
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppOpenMode>)(__InArgument2.Expression)).DisplayName = "Literal<NAppOpenMode>";
-            __InArgument2.EvaluationOrder = -1;
-            __NApplicationCard1_201.OpenMode = __InArgument2;
+            __InArgument2.Expression.DisplayName = "Literal<NAppOpenMode>";
+            __InArgument2.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __NApplicationCard1.OpenMode = __InArgument2;
             // The card's body receives its session data as "WSSessionData", and it is left unused
             // here. Steps added to the Do sequence run before the browser is closed.
             System.Activities.ActivityAction<object> __ActivityDelegate2 = new System.Activities.ActivityAction<object>();
@@ -309,7 +296,7 @@ namespace TalbeBex
             __DelegateInArgument1.Name = "WSSessionData";
             __ActivityDelegate2.Argument = __DelegateInArgument1;
             System.Activities.Statements.Sequence __sequence9 = new System.Activities.Statements.Sequence();
-            __ActivityDelegate2.Handler = ((System.Activities.Statements.Sequence)(this.Init(__sequence9, "Sequence_2")));
+            __ActivityDelegate2.Handler = (System.Activities.Statements.Sequence)this.Init(__sequence9, "Sequence_2");
             __sequence9.DisplayName = "Do";
             __ActivityDelegate2.DisplayName = "ActivityAction`1";
             // The target app data describes the browser the card was designed against. Because the
@@ -349,27 +336,25 @@ namespace TalbeBex
                 "gVD2nY1Kh0Co7QNR+X4QKjov0Snbrbmm7LhueKXTcln5h6tEthcYBbeC7c9zykJb9JXJHndY2EXRfv6KvPYLEp+0X" +
                 "1xV0H6ZsajdyupnbdYmFdttWFncelOX8q6rZcp+q2UV/VbI/gWd5kRPi9nu+wAAAABJRU5ErkJggg==";
             __TargetApp1.InformativeScreenshot = "39e348abb148011526efdfe5542bbc79.png";
-            UiPath.UIAutomationNext.TargetApp __TargetApp1_202 = __TargetApp1;
             System.Activities.InArgument<string> __InArgument3 = new System.Activities.InArgument<string>();
             __InArgument3.Expression = new System.Activities.Expressions.Literal<string>
             {
                 Value = "<html app=\'firefox.exe\' title=\'Nyt privat faneblad\' />",
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<String>)(__InArgument3.Expression)).DisplayName = "Literal<String>";
-            __InArgument3.EvaluationOrder = -1;
-            __TargetApp1_202.Selector = __InArgument3;
+            __InArgument3.Expression.DisplayName = "Literal<String>";
+            __InArgument3.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __TargetApp1.Selector = __InArgument3;
             __TargetApp1.Title = "Nyt privat faneblad";
-            UiPath.UIAutomationNext.TargetApp __TargetApp1_203 = __TargetApp1;
             System.Activities.InArgument<string> __InArgument4 = new System.Activities.InArgument<string>();
             __InArgument4.Expression = new System.Activities.Expressions.Literal<string>
             {
                 Value = "about:privatebrowsing",
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<String>)(__InArgument4.Expression)).DisplayName = "Literal<String>";
-            __InArgument4.EvaluationOrder = -1;
-            __TargetApp1_203.Url = __InArgument4;
+            __InArgument4.Expression.DisplayName = "Literal<String>";
+            __InArgument4.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __TargetApp1.Url = __InArgument4;
             // The title is matched loosely, so a browser whose tab title differs from the recorded
             // one can still match.
             __TargetApp1.IsExactTitleEnabled = false;
@@ -385,25 +370,24 @@ namespace TalbeBex
             __NApplicationCard1.ConnectionId = null;
             __NApplicationCard1.ConnectionName = null;
             __NApplicationCard1.IsAuthenticationRequired = false;
-            __param8.Add(((UiPath.UIAutomationNext.Activities.NApplicationCard)(this.Init(__NApplicationCard1, "NApplicationCard_1"))));
+            __sequence8.Activities.Add((UiPath.UIAutomationNext.Activities.NApplicationCard)this.Init(__NApplicationCard1, "NApplicationCard_1"));
             // The exit message comes after the card. It is written only when the close has
             // succeeded, so a failed run logs the enter line without a matching exit line.
             UiPath.Core.Activities.LogMessage __LogMessage4 = new UiPath.Core.Activities.LogMessage();
             __LogMessage4.DisplayName = "Log Message";
-            UiPath.Core.Activities.LogMessage __LogMessage4_204 = __LogMessage4;
             System.Activities.InArgument<UiPath.Core.Activities.LogLevel> __InArgument18 = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
             __InArgument18.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
             {
                 Value = UiPath.Core.Activities.LogLevel.Info,
                 Result = null
             };
-            ((System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>)(__InArgument18.Expression)).DisplayName = "Literal<LogLevel>";
-            __InArgument18.EvaluationOrder = -1;
-            __LogMessage4_204.Level = __InArgument18;
+            __InArgument18.Expression.DisplayName = "Literal<LogLevel>";
+            __InArgument18.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            __LogMessage4.Level = __InArgument18;
             __LogMessage4.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Exit \'ElvoTix_Logout\'\""));
-            __param8.Add(((UiPath.Core.Activities.LogMessage)(this.Init(__LogMessage4, "LogMessage_2"))));
+            __sequence8.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(__LogMessage4, "LogMessage_2"));
             __sequence8.DisplayName = "ElvoTix_Logout";
-            __param4_1.Add(((System.Activities.Statements.Sequence)(this.Init(__sequence8, "Sequence_1"))));
+            __sequence4_1.Activities.Add((System.Activities.Statements.Sequence)this.Init(__sequence8, "Sequence_1"));
             __sequence4_1.DisplayName = "Sequence";
             __try2.Try = __sequence4_1;
             // The finally restores the directory again using the same saved value. After a rethrow
@@ -411,9 +395,7 @@ namespace TalbeBex
             System.Activities.Statements.If __if9 = new System.Activities.Statements.If();
             __if9.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrap" +
                         "per"));
-            System.Activities.Statements.If __if33 = __if9;
             System.Activities.Statements.Sequence __sequence15 = new System.Activities.Statements.Sequence();
-            Collection<System.Activities.Activity> __param15 = __sequence15.Activities;
             System.Activities.Statements.Assign __assign10 = new System.Activities.Statements.Assign();
             System.Activities.OutArgument<string> __ref4 = new System.Activities.OutArgument<string>();
             Microsoft.VisualBasic.Activities.VisualBasicReference<string> __reference4_1 = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
@@ -421,22 +403,22 @@ namespace TalbeBex
             __reference4_1.Result = null;
             __reference4_1.DisplayName = "VisualBasicReference<String>";
             __ref4.Expression = __reference4_1;
-            __ref4.EvaluationOrder = -1;
+            __ref4.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
             __assign10.To = __ref4;
             __assign10.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
             __assign10.DisplayName = "Assign";
-            __param15.Add(__assign10);
+            __sequence15.Activities.Add(__assign10);
             __sequence15.DisplayName = "Sequence";
-            __if33.Then = __sequence15;
-            __if33.Else = null;
-            __if33.DisplayName = "If";
-            __try2.Finally = __if33;
+            __if9.Then = __sequence15;
+            __if9.Else = null;
+            __if9.DisplayName = "If";
+            __try2.Finally = __if9;
             __try2.DisplayName = "TryCatch";
-            __param2_5.Add(__try2);
+            __sequence2.Activities.Add(__try2);
             // The variable must be added to the sequence that encloses the TryCatch. If it is
             // placed on an inner sequence, it is out of scope for the catch and finally texts that
             // name it.
-            __sequence2.Variables.Add(((System.Activities.Variable)(____currentDirectory____variable)));
+            __sequence2.Variables.Add(__variable1_0);
             __sequence2.DisplayName = "Sequence";
             return __sequence2;
         }
