@@ -306,7 +306,7 @@ namespace TalbeBex
             // Every exception type is caught, but only so the working directory can be restored.
             // Rethrow passes the original exception on unchanged, so callers still see the
             // credential, selector or timeout failure itself.
-            var catch_1 = new Catch<System.Exception>
+            var catchException = new Catch<System.Exception>
             {
                 Action = new ActivityAction<System.Exception>
                 {
@@ -648,7 +648,7 @@ namespace TalbeBex
             };
             // The root sequence owns the current-directory variable, so the value stays in scope
             // for the Try, the catch handler and Finally alike.
-            var Body = new Sequence
+            var body = new Sequence
             {
                 Activities = 
                 {
@@ -659,7 +659,7 @@ namespace TalbeBex
                         // everything.
                         Catches = 
                         {
-                            catch_1
+                            catchException
                         },
                         Try = new Sequence
                         {
@@ -805,7 +805,7 @@ namespace TalbeBex
             };
             // A new tree is returned on every call. No activity object is shared between two
             // builds, so the ids in IdRefDictionary always belong to that build.
-            return Body;
+            return body;
         }
 
         /// <summary>

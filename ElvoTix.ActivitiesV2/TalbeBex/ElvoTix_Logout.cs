@@ -142,172 +142,172 @@ namespace TalbeBex
             // The catch handler is built before the variable it reads. It reaches that variable
             // through the text "____currentDirectory____", which is resolved by name at run time.
             // Renaming the variable without changing these texts breaks the restore.
-            System.Activities.Statements.Catch<System.Exception> __handler1 = new System.Activities.Statements.Catch<System.Exception>();
-            System.Activities.ActivityAction<System.Exception> __ActivityDelegate1 = new System.Activities.ActivityAction<System.Exception>();
-            __ActivityDelegate1.DisplayName = "ActivityAction`1";
+            System.Activities.Statements.Catch<System.Exception> catchException = new System.Activities.Statements.Catch<System.Exception>();
+            System.Activities.ActivityAction<System.Exception> catchAction = new System.Activities.ActivityAction<System.Exception>();
+            catchAction.DisplayName = "ActivityAction`1";
             // The handler first puts the saved working directory back and only then rethrows. This
             // way the directory is already restored when the exception leaves this activity, and
             // the caller still sees the original exception.
-            System.Activities.Statements.Sequence __sequence2_5 = new System.Activities.Statements.Sequence();
-            System.Activities.Statements.If __if1_1 = new System.Activities.Statements.If();
+            System.Activities.Statements.Sequence catchSequence = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.If catchRestore = new System.Activities.Statements.If();
             // The flag is read at run time. If it is false, nothing is ever saved, and the handler
             // does nothing but rethrow.
-            __if1_1.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
-            System.Activities.Statements.Sequence __sequence12 = new System.Activities.Statements.Sequence();
-            System.Activities.Statements.Assign __assign2 = new System.Activities.Statements.Assign();
-            System.Activities.OutArgument<string> __ref1 = new System.Activities.OutArgument<string>();
-            Microsoft.VisualBasic.Activities.VisualBasicReference<string> __reference1_1 = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
-            __reference1_1.ExpressionText = "System.Environment.CurrentDirectory";
-            __reference1_1.Result = null;
-            __reference1_1.DisplayName = "VisualBasicReference<String>";
-            __ref1.Expression = __reference1_1;
-            __ref1.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __assign2.To = __ref1;
-            __assign2.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
-            __assign2.DisplayName = "Assign";
-            __sequence12.Activities.Add(__assign2);
-            __sequence12.DisplayName = "Sequence";
-            __if1_1.Then = __sequence12;
-            __if1_1.Else = null;
-            __if1_1.DisplayName = "If";
-            __sequence2_5.Activities.Add(__if1_1);
+            catchRestore.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
+            System.Activities.Statements.Sequence catchRestoreSequence = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.Assign catchRestoreAssign = new System.Activities.Statements.Assign();
+            System.Activities.OutArgument<string> catchRestoreTo = new System.Activities.OutArgument<string>();
+            Microsoft.VisualBasic.Activities.VisualBasicReference<string> catchRestoreReference = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
+            catchRestoreReference.ExpressionText = "System.Environment.CurrentDirectory";
+            catchRestoreReference.Result = null;
+            catchRestoreReference.DisplayName = "VisualBasicReference<String>";
+            catchRestoreTo.Expression = catchRestoreReference;
+            catchRestoreTo.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            catchRestoreAssign.To = catchRestoreTo;
+            catchRestoreAssign.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
+            catchRestoreAssign.DisplayName = "Assign";
+            catchRestoreSequence.Activities.Add(catchRestoreAssign);
+            catchRestoreSequence.DisplayName = "Sequence";
+            catchRestore.Then = catchRestoreSequence;
+            catchRestore.Else = null;
+            catchRestore.DisplayName = "If";
+            catchSequence.Activities.Add(catchRestore);
             // Rethrow keeps the original exception and stack, so callers see the real failure
             // rather than something raised inside the handler.
-            System.Activities.Statements.Rethrow __rethrow1_1 = new System.Activities.Statements.Rethrow();
-            __rethrow1_1.DisplayName = "Rethrow";
-            __sequence2_5.Activities.Add(__rethrow1_1);
-            __sequence2_5.DisplayName = "Sequence";
-            __ActivityDelegate1.Handler = __sequence2_5;
-            __handler1.Action = __ActivityDelegate1;
+            System.Activities.Statements.Rethrow rethrow = new System.Activities.Statements.Rethrow();
+            rethrow.DisplayName = "Rethrow";
+            catchSequence.Activities.Add(rethrow);
+            catchSequence.DisplayName = "Sequence";
+            catchAction.Handler = catchSequence;
+            catchException.Action = catchAction;
             // The variable is declared on the outermost sequence. That scope lets the try body,
             // the catch handler and the finally block all read and write the same saved value.
-            System.Activities.Variable<string> __variable1_0 = new System.Activities.Variable<string>
+            System.Activities.Variable<string> currentDirectory = new System.Activities.Variable<string>
             {
                 Name = "____currentDirectory____",
                 Modifiers = System.Activities.VariableModifiers.None
             };
-            System.Activities.Statements.Sequence __sequence2 = new System.Activities.Statements.Sequence();
-            System.Activities.Statements.TryCatch __try2 = new System.Activities.Statements.TryCatch();
-            __try2.Catches.Add(__handler1);
-            System.Activities.Statements.Sequence __sequence4_1 = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.Sequence body = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.TryCatch tryCatch = new System.Activities.Statements.TryCatch();
+            tryCatch.Catches.Add(catchException);
+            System.Activities.Statements.Sequence trySequence = new System.Activities.Statements.Sequence();
             // The wrapper runs inside the try. That way a failure while the content path is being
             // resolved still reaches the catch and the finally block.
-            System.Activities.Statements.If __if4_5 = new System.Activities.Statements.If();
-            __if4_5.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
-            System.Activities.Statements.Sequence __sequence13 = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.If trySwitch = new System.Activities.Statements.If();
+            trySwitch.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrapper"));
+            System.Activities.Statements.Sequence trySwitchSequence = new System.Activities.Statements.Sequence();
             // The directory is saved before it is changed. Swapping these two assigns would save
             // the content path, and the caller's directory would never come back.
-            System.Activities.Statements.Assign __assign5 = new System.Activities.Statements.Assign();
-            System.Activities.OutArgument<string> __ref2 = new System.Activities.OutArgument<string>();
-            System.Activities.Expressions.VariableReference<string> __reference2_5 = new System.Activities.Expressions.VariableReference<string>
+            System.Activities.Statements.Assign saveAssign = new System.Activities.Statements.Assign();
+            System.Activities.OutArgument<string> saveTo = new System.Activities.OutArgument<string>();
+            System.Activities.Expressions.VariableReference<string> saveReference = new System.Activities.Expressions.VariableReference<string>
             {
-                Variable = __variable1_0
+                Variable = currentDirectory
             };
-            __reference2_5.Result = null;
-            __reference2_5.DisplayName = "VariableReference<String>";
-            __ref2.Expression = __reference2_5;
-            __ref2.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __assign5.To = __ref2;
-            __assign5.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.Environment.CurrentDirectory"));
-            __assign5.DisplayName = "Assign";
-            __sequence13.Activities.Add(__assign5);
+            saveReference.Result = null;
+            saveReference.DisplayName = "VariableReference<String>";
+            saveTo.Expression = saveReference;
+            saveTo.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            saveAssign.To = saveTo;
+            saveAssign.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.Environment.CurrentDirectory"));
+            saveAssign.DisplayName = "Assign";
+            trySwitchSequence.Activities.Add(saveAssign);
             // The new directory is "..\..\content", taken relative to the folder of the package
             // assembly. The backslashes are swapped for the platform separator. For example, an
             // assembly at /pkg/lib/net6.0/x.dll gives /pkg/lib/net6.0/../../content, which is
             // /pkg/content. Path.Combine does not collapse the "..". If Type.GetType cannot find
             // the named type, it returns null, and the member access throws. That throw is caught,
             // the saved directory has already been recorded by then, and so it is restored.
-            System.Activities.Statements.Assign __assign7 = new System.Activities.Statements.Assign();
-            System.Activities.OutArgument<string> __ref3_5 = new System.Activities.OutArgument<string>();
-            Microsoft.VisualBasic.Activities.VisualBasicReference<string> __reference3_1 = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
-            __reference3_1.ExpressionText = "System.Environment.CurrentDirectory";
-            __reference3_1.Result = null;
-            __reference3_1.DisplayName = "VisualBasicReference<String>";
-            __ref3_5.Expression = __reference3_1;
-            __ref3_5.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __assign7.To = __ref3_5;
-            __assign7.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"TalbeBex" +
+            System.Activities.Statements.Assign switchAssign = new System.Activities.Statements.Assign();
+            System.Activities.OutArgument<string> switchTo = new System.Activities.OutArgument<string>();
+            Microsoft.VisualBasic.Activities.VisualBasicReference<string> switchReference = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
+            switchReference.ExpressionText = "System.Environment.CurrentDirectory";
+            switchReference.Result = null;
+            switchReference.DisplayName = "VisualBasicReference<String>";
+            switchTo.Expression = switchReference;
+            switchTo.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            switchAssign.To = switchTo;
+            switchAssign.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("System.IO.Path.Combine(new System.IO.FileInfo(System.Type.GetType(\"TalbeBex" +
                         ".ElvoTix_Logout, ElvoTix.ActivitiesV2\").Assembly.Location).Direc" +
                         "tory.FullName, \"..\\..\\content\".Replace(\"\\\"C, System.IO.Path.DirectorySeparatorChar)" +
                         ")"));
-            __assign7.DisplayName = "Assign";
-            __sequence13.Activities.Add(__assign7);
-            __sequence13.DisplayName = "Sequence";
-            __if4_5.Then = __sequence13;
-            __if4_5.Else = null;
-            __if4_5.DisplayName = "If";
-            __sequence4_1.Activities.Add(__if4_5);
+            switchAssign.DisplayName = "Assign";
+            trySwitchSequence.Activities.Add(switchAssign);
+            trySwitchSequence.DisplayName = "Sequence";
+            trySwitch.Then = trySwitchSequence;
+            trySwitch.Else = null;
+            trySwitch.DisplayName = "If";
+            trySequence.Activities.Add(trySwitch);
             // This sequence is the step itself. Its display name and its id "Sequence_1" are what
             // logs and traces show.
-            System.Activities.Statements.Sequence __sequence8 = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.Sequence logoutSequence = new System.Activities.Statements.Sequence();
             // The enter message is written inside the try, after the directory switch. A failure
             // in the switch therefore produces no enter line.
-            UiPath.Core.Activities.LogMessage __LogMessage2 = new UiPath.Core.Activities.LogMessage();
-            __LogMessage2.DisplayName = "Log Message";
-            System.Activities.InArgument<UiPath.Core.Activities.LogLevel> __InArgument16 = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
-            __InArgument16.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
+            UiPath.Core.Activities.LogMessage logEnter = new UiPath.Core.Activities.LogMessage();
+            logEnter.DisplayName = "Log Message";
+            System.Activities.InArgument<UiPath.Core.Activities.LogLevel> logEnterLevel = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
+            logEnterLevel.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
             {
                 Value = UiPath.Core.Activities.LogLevel.Info,
                 Result = null
             };
-            __InArgument16.Expression.DisplayName = "Literal<LogLevel>";
-            __InArgument16.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __LogMessage2.Level = __InArgument16;
-            __LogMessage2.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Enter \'ElvoTix_Logout\'\""));
-            __sequence8.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(__LogMessage2, "LogMessage_1"));
+            logEnterLevel.Expression.DisplayName = "Literal<LogLevel>";
+            logEnterLevel.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            logEnter.Level = logEnterLevel;
+            logEnter.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Enter \'ElvoTix_Logout\'\""));
+            logoutSequence.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(logEnter, "LogMessage_1"));
             // The card attaches to the browser passed in as in_Browser. OpenMode Never means it
             // never starts a browser of its own, so in_Browser has to refer to a live browser.
-            UiPath.UIAutomationNext.Activities.NApplicationCard __NApplicationCard1 = new UiPath.UIAutomationNext.Activities.NApplicationCard();
-            __NApplicationCard1.AttachMode = UiPath.UIAutomationNext.Enums.NAppAttachMode.SingleWindow;
-            __NApplicationCard1.DisplayName = "Use Browser Firefox";
+            UiPath.UIAutomationNext.Activities.NApplicationCard useBrowser = new UiPath.UIAutomationNext.Activities.NApplicationCard();
+            useBrowser.AttachMode = UiPath.UIAutomationNext.Enums.NAppAttachMode.SingleWindow;
+            useBrowser.DisplayName = "Use Browser Firefox";
             // CloseMode Always closes the attached browser when the card finishes. The Do body is
             // empty, so this close is the whole effect of the step.
-            System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode> __InArgument1 = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode>();
-            __InArgument1.Expression = new System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppCloseMode>
+            System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode> closeMode = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppCloseMode>();
+            closeMode.Expression = new System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppCloseMode>
             {
                 Value = UiPath.UIAutomationNext.Enums.NAppCloseMode.Always,
                 Result = null
             };
-            __InArgument1.Expression.DisplayName = "Literal<NAppCloseMode>";
-            __InArgument1.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __NApplicationCard1.CloseMode = __InArgument1;
-            __NApplicationCard1.IsIncognito = null;
-            __NApplicationCard1.OutUiElement = null;
-            __NApplicationCard1.ScopeGuid = "0d55b8c5-e409-4852-a378-53bdb805da2b";
-            __NApplicationCard1.Version = UiPath.UIAutomationNext.Enums.NApplicationCardVersion.V3;
-            __NApplicationCard1.WindowResize = UiPath.UIAutomationNext.Enums.NWindowResize.None;
-            __NApplicationCard1.InUiElement = new System.Activities.InArgument<UiPath.Core.UiElement>(new Microsoft.VisualBasic.Activities.VisualBasicValue<UiPath.Core.UiElement>("in_Browser"));
+            closeMode.Expression.DisplayName = "Literal<NAppCloseMode>";
+            closeMode.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            useBrowser.CloseMode = closeMode;
+            useBrowser.IsIncognito = null;
+            useBrowser.OutUiElement = null;
+            useBrowser.ScopeGuid = "0d55b8c5-e409-4852-a378-53bdb805da2b";
+            useBrowser.Version = UiPath.UIAutomationNext.Enums.NApplicationCardVersion.V3;
+            useBrowser.WindowResize = UiPath.UIAutomationNext.Enums.NWindowResize.None;
+            useBrowser.InUiElement = new System.Activities.InArgument<UiPath.Core.UiElement>(new Microsoft.VisualBasic.Activities.VisualBasicValue<UiPath.Core.UiElement>("in_Browser"));
             // Simulate sends input without needing the window to have focus.
-            __NApplicationCard1.InteractionMode = UiPath.UIAutomationNext.Enums.NInteractionMode.Simulate;
-            System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode> __InArgument2 = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode>();
-            __InArgument2.Expression = new System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppOpenMode>
+            useBrowser.InteractionMode = UiPath.UIAutomationNext.Enums.NInteractionMode.Simulate;
+            System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode> openMode = new System.Activities.InArgument<UiPath.UIAutomationNext.Enums.NAppOpenMode>();
+            openMode.Expression = new System.Activities.Expressions.Literal<UiPath.UIAutomationNext.Enums.NAppOpenMode>
             {
                 Value = UiPath.UIAutomationNext.Enums.NAppOpenMode.Never,
                 Result = null
             };
-            __InArgument2.Expression.DisplayName = "Literal<NAppOpenMode>";
-            __InArgument2.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __NApplicationCard1.OpenMode = __InArgument2;
+            openMode.Expression.DisplayName = "Literal<NAppOpenMode>";
+            openMode.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            useBrowser.OpenMode = openMode;
             // The card's body receives its session data as "WSSessionData", and it is left unused
             // here. Steps added to the Do sequence run before the browser is closed.
-            System.Activities.ActivityAction<object> __ActivityDelegate2 = new System.Activities.ActivityAction<object>();
-            __NApplicationCard1.Body = __ActivityDelegate2;
-            System.Activities.DelegateInArgument<object> __DelegateInArgument1 = new System.Activities.DelegateInArgument<object>();
-            __DelegateInArgument1.Name = "WSSessionData";
-            __ActivityDelegate2.Argument = __DelegateInArgument1;
-            System.Activities.Statements.Sequence __sequence9 = new System.Activities.Statements.Sequence();
-            __ActivityDelegate2.Handler = (System.Activities.Statements.Sequence)this.Init(__sequence9, "Sequence_2");
-            __sequence9.DisplayName = "Do";
-            __ActivityDelegate2.DisplayName = "ActivityAction`1";
+            System.Activities.ActivityAction<object> browserBody = new System.Activities.ActivityAction<object>();
+            useBrowser.Body = browserBody;
+            System.Activities.DelegateInArgument<object> sessionData = new System.Activities.DelegateInArgument<object>();
+            sessionData.Name = "WSSessionData";
+            browserBody.Argument = sessionData;
+            System.Activities.Statements.Sequence doSequence = new System.Activities.Statements.Sequence();
+            browserBody.Handler = (System.Activities.Statements.Sequence)this.Init(doSequence, "Sequence_2");
+            doSequence.DisplayName = "Do";
+            browserBody.DisplayName = "ActivityAction`1";
             // The target app data describes the browser the card was designed against. Because the
             // card attaches through InUiElement, the selector, title and URL here identify that
             // window rather than cause anything to open.
-            UiPath.UIAutomationNext.TargetApp __TargetApp1 = new UiPath.UIAutomationNext.TargetApp();
+            UiPath.UIAutomationNext.TargetApp browser = new UiPath.UIAutomationNext.TargetApp();
             // The area is the recorded window bounds. The negative origin is read as it stands:
             // left and top at -8, width 2576, height 1408.
-            __TargetApp1.Area = ((System.Drawing.Rectangle)(System.ComponentModel.TypeDescriptor.GetConverter(typeof(System.Drawing.Rectangle)).ConvertFromInvariantString("-8, -8, 2576, 1408")));
-            __TargetApp1.BrowserType = UiPath.UIAutomationNext.Enums.NBrowserType.Firefox;
-            __TargetApp1.IconBase64 = "iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAAAXNSR0IArs4c6QAAAARnQU1BAACxjwv8YQUA" +
+            browser.Area = ((System.Drawing.Rectangle)(System.ComponentModel.TypeDescriptor.GetConverter(typeof(System.Drawing.Rectangle)).ConvertFromInvariantString("-8, -8, 2576, 1408")));
+            browser.BrowserType = UiPath.UIAutomationNext.Enums.NBrowserType.Firefox;
+            browser.IconBase64 = "iVBORw0KGgoAAAANSUhEUgAAACAAAAAgCAYAAABzenr0AAAAAXNSR0IArs4c6QAAAARnQU1BAACxjwv8YQUA" +
                 "AAAJcEhZcwAADsMAAA7DAcdvqGQAAAa5SURBVFhHrVcJUJRlGF6zoTRHR3O8rRRKRhOdhPFKRkEURREpNFEw" +
                 "vM9ydkyLQ7yPwgtHSNJBy2vUmsYID7REEhEVheVaVA45FpYFYRf2eHrfn//fZZdFsXxnntl/v+/93uf53+/9" +
                 "jl/2IguRpRIyrCDn37aEboQ+IviZ2oQ+C/xnswwkBO5FmEaIIMQT0gi5IviZ27iPfXoSLGK02KwHEhwI4YQMgo" +
@@ -335,92 +335,92 @@ namespace TalbeBex
                 "naaTGF8YPvGGwXkSDC4ToXf2gsZpBtSDFmerXZcOr/ZYJLLaMApMMK0OBt8bm/04pamIj7E7fTC9k//VnK7+uqLe" +
                 "gVD2nY1Kh0Co7QNR+X4QKjov0Snbrbmm7LhueKXTcln5h6tEthcYBbeC7c9zykJb9JXJHndY2EXRfv6KvPYLEp+0X" +
                 "1xV0H6ZsajdyupnbdYmFdttWFncelOX8q6rZcp+q2UV/VbI/gWd5kRPi9nu+wAAAABJRU5ErkJggg==";
-            __TargetApp1.InformativeScreenshot = "39e348abb148011526efdfe5542bbc79.png";
-            System.Activities.InArgument<string> __InArgument3 = new System.Activities.InArgument<string>();
-            __InArgument3.Expression = new System.Activities.Expressions.Literal<string>
+            browser.InformativeScreenshot = "39e348abb148011526efdfe5542bbc79.png";
+            System.Activities.InArgument<string> browserSelector = new System.Activities.InArgument<string>();
+            browserSelector.Expression = new System.Activities.Expressions.Literal<string>
             {
                 Value = "<html app=\'firefox.exe\' title=\'Nyt privat faneblad\' />",
                 Result = null
             };
-            __InArgument3.Expression.DisplayName = "Literal<String>";
-            __InArgument3.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __TargetApp1.Selector = __InArgument3;
-            __TargetApp1.Title = "Nyt privat faneblad";
-            System.Activities.InArgument<string> __InArgument4 = new System.Activities.InArgument<string>();
-            __InArgument4.Expression = new System.Activities.Expressions.Literal<string>
+            browserSelector.Expression.DisplayName = "Literal<String>";
+            browserSelector.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            browser.Selector = browserSelector;
+            browser.Title = "Nyt privat faneblad";
+            System.Activities.InArgument<string> browserUrl = new System.Activities.InArgument<string>();
+            browserUrl.Expression = new System.Activities.Expressions.Literal<string>
             {
                 Value = "about:privatebrowsing",
                 Result = null
             };
-            __InArgument4.Expression.DisplayName = "Literal<String>";
-            __InArgument4.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __TargetApp1.Url = __InArgument4;
+            browserUrl.Expression.DisplayName = "Literal<String>";
+            browserUrl.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            browser.Url = browserUrl;
             // The title is matched loosely, so a browser whose tab title differs from the recorded
             // one can still match.
-            __TargetApp1.IsExactTitleEnabled = false;
-            __NApplicationCard1.TargetApp = __TargetApp1;
-            __NApplicationCard1.OCREngine = null;
+            browser.IsExactTitleEnabled = false;
+            useBrowser.TargetApp = browser;
+            useBrowser.OCREngine = null;
             // Leaving ContinueOnError and Timeout null keeps the activity defaults. With these
             // defaults, an attach failure is expected to throw into the catch above.
-            __NApplicationCard1.ContinueOnError = null;
-            __NApplicationCard1.Timeout = null;
-            __NApplicationCard1.UserDataFolderMode = null;
-            __NApplicationCard1.UserDataFolderPath = null;
-            __NApplicationCard1.WebDriverMode = null;
-            __NApplicationCard1.ConnectionId = null;
-            __NApplicationCard1.ConnectionName = null;
-            __NApplicationCard1.IsAuthenticationRequired = false;
-            __sequence8.Activities.Add((UiPath.UIAutomationNext.Activities.NApplicationCard)this.Init(__NApplicationCard1, "NApplicationCard_1"));
+            useBrowser.ContinueOnError = null;
+            useBrowser.Timeout = null;
+            useBrowser.UserDataFolderMode = null;
+            useBrowser.UserDataFolderPath = null;
+            useBrowser.WebDriverMode = null;
+            useBrowser.ConnectionId = null;
+            useBrowser.ConnectionName = null;
+            useBrowser.IsAuthenticationRequired = false;
+            logoutSequence.Activities.Add((UiPath.UIAutomationNext.Activities.NApplicationCard)this.Init(useBrowser, "NApplicationCard_1"));
             // The exit message comes after the card. It is written only when the close has
             // succeeded, so a failed run logs the enter line without a matching exit line.
-            UiPath.Core.Activities.LogMessage __LogMessage4 = new UiPath.Core.Activities.LogMessage();
-            __LogMessage4.DisplayName = "Log Message";
-            System.Activities.InArgument<UiPath.Core.Activities.LogLevel> __InArgument18 = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
-            __InArgument18.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
+            UiPath.Core.Activities.LogMessage logExit = new UiPath.Core.Activities.LogMessage();
+            logExit.DisplayName = "Log Message";
+            System.Activities.InArgument<UiPath.Core.Activities.LogLevel> logExitLevel = new System.Activities.InArgument<UiPath.Core.Activities.LogLevel>();
+            logExitLevel.Expression = new System.Activities.Expressions.Literal<UiPath.Core.Activities.LogLevel>
             {
                 Value = UiPath.Core.Activities.LogLevel.Info,
                 Result = null
             };
-            __InArgument18.Expression.DisplayName = "Literal<LogLevel>";
-            __InArgument18.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __LogMessage4.Level = __InArgument18;
-            __LogMessage4.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Exit \'ElvoTix_Logout\'\""));
-            __sequence8.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(__LogMessage4, "LogMessage_2"));
-            __sequence8.DisplayName = "ElvoTix_Logout";
-            __sequence4_1.Activities.Add((System.Activities.Statements.Sequence)this.Init(__sequence8, "Sequence_1"));
-            __sequence4_1.DisplayName = "Sequence";
-            __try2.Try = __sequence4_1;
+            logExitLevel.Expression.DisplayName = "Literal<LogLevel>";
+            logExitLevel.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            logExit.Level = logExitLevel;
+            logExit.Message = new System.Activities.InArgument<object>(new Microsoft.VisualBasic.Activities.VisualBasicValue<object>("\"Exit \'ElvoTix_Logout\'\""));
+            logoutSequence.Activities.Add((UiPath.Core.Activities.LogMessage)this.Init(logExit, "LogMessage_2"));
+            logoutSequence.DisplayName = "ElvoTix_Logout";
+            trySequence.Activities.Add((System.Activities.Statements.Sequence)this.Init(logoutSequence, "Sequence_1"));
+            trySequence.DisplayName = "Sequence";
+            tryCatch.Try = trySequence;
             // The finally restores the directory again using the same saved value. After a rethrow
             // in the catch, this writes the identical path a second time, which is harmless.
-            System.Activities.Statements.If __if9 = new System.Activities.Statements.If();
-            __if9.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrap" +
+            System.Activities.Statements.If finallyRestore = new System.Activities.Statements.If();
+            finallyRestore.Condition = new System.Activities.InArgument<bool>(new Microsoft.VisualBasic.Activities.VisualBasicValue<bool>("__TalbeBex.ElvoTix_Logout__.CompilationFlags.EnableCurrentDirectoryWrap" +
                         "per"));
-            System.Activities.Statements.Sequence __sequence15 = new System.Activities.Statements.Sequence();
-            System.Activities.Statements.Assign __assign10 = new System.Activities.Statements.Assign();
-            System.Activities.OutArgument<string> __ref4 = new System.Activities.OutArgument<string>();
-            Microsoft.VisualBasic.Activities.VisualBasicReference<string> __reference4_1 = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
-            __reference4_1.ExpressionText = "System.Environment.CurrentDirectory";
-            __reference4_1.Result = null;
-            __reference4_1.DisplayName = "VisualBasicReference<String>";
-            __ref4.Expression = __reference4_1;
-            __ref4.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
-            __assign10.To = __ref4;
-            __assign10.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
-            __assign10.DisplayName = "Assign";
-            __sequence15.Activities.Add(__assign10);
-            __sequence15.DisplayName = "Sequence";
-            __if9.Then = __sequence15;
-            __if9.Else = null;
-            __if9.DisplayName = "If";
-            __try2.Finally = __if9;
-            __try2.DisplayName = "TryCatch";
-            __sequence2.Activities.Add(__try2);
+            System.Activities.Statements.Sequence finallyRestoreSequence = new System.Activities.Statements.Sequence();
+            System.Activities.Statements.Assign finallyRestoreAssign = new System.Activities.Statements.Assign();
+            System.Activities.OutArgument<string> finallyRestoreTo = new System.Activities.OutArgument<string>();
+            Microsoft.VisualBasic.Activities.VisualBasicReference<string> finallyRestoreReference = new Microsoft.VisualBasic.Activities.VisualBasicReference<string>();
+            finallyRestoreReference.ExpressionText = "System.Environment.CurrentDirectory";
+            finallyRestoreReference.Result = null;
+            finallyRestoreReference.DisplayName = "VisualBasicReference<String>";
+            finallyRestoreTo.Expression = finallyRestoreReference;
+            finallyRestoreTo.EvaluationOrder = System.Activities.Argument.UnspecifiedEvaluationOrder;
+            finallyRestoreAssign.To = finallyRestoreTo;
+            finallyRestoreAssign.Value = new System.Activities.InArgument<string>(new Microsoft.VisualBasic.Activities.VisualBasicValue<string>("____currentDirectory____"));
+            finallyRestoreAssign.DisplayName = "Assign";
+            finallyRestoreSequence.Activities.Add(finallyRestoreAssign);
+            finallyRestoreSequence.DisplayName = "Sequence";
+            finallyRestore.Then = finallyRestoreSequence;
+            finallyRestore.Else = null;
+            finallyRestore.DisplayName = "If";
+            tryCatch.Finally = finallyRestore;
+            tryCatch.DisplayName = "TryCatch";
+            body.Activities.Add(tryCatch);
             // The variable must be added to the sequence that encloses the TryCatch. If it is
             // placed on an inner sequence, it is out of scope for the catch and finally texts that
             // name it.
-            __sequence2.Variables.Add(__variable1_0);
-            __sequence2.DisplayName = "Sequence";
-            return __sequence2;
+            body.Variables.Add(currentDirectory);
+            body.DisplayName = "Sequence";
+            return body;
         }
         internal Dictionary<object, string> IdRefDictionary { get; set; }
         /// <summary>
