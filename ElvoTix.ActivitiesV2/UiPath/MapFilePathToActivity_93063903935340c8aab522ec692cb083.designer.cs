@@ -9,11 +9,11 @@ namespace UiPath {
     
     public static class MapFilePathToActivity_93063903935340c8aab522ec692cb083 {
         public static System.Activities.Activity MapFilePathToActivity(string relativePath) {
-            if ((relativePath == "ElvoTix_Login.xaml")) {
+            if (relativePath == "ElvoTix_Login.xaml") {
                 return new TalbeBex.ElvoTix_Login();
             }
             else {
-                if ((relativePath == "ElvoTix_Logout.xaml")) {
+                if (relativePath == "ElvoTix_Logout.xaml") {
                     return new TalbeBex.ElvoTix_Logout();
                 }
             }
